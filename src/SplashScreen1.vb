@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public NotInheritable Class SplashScreen1
 
     Private Sub SplashScreen1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
